@@ -97,6 +97,23 @@ namespace DYNAMICTWAINCTRLLib {
     }
 
     /// <summary>
+    /// Event interface of the control: one .NET event per _IDynamicTwainEvents method, served by
+    /// the event provider below.
+    /// </summary>
+    [global::System.Runtime.InteropServices.ComEventInterface(typeof(_IDynamicTwainEvents), typeof(_IDynamicTwainEvents_EventProvider))]
+    [global::System.Runtime.InteropServices.TypeLibType((short)(16))]
+    [global::System.Runtime.InteropServices.ComVisible(false)]
+    public interface _IDynamicTwainEvents_Event
+    {
+        event _IDynamicTwainEvents_OnPostTransferEventHandler OnPostTransfer;
+        event _IDynamicTwainEvents_OnPreTransferEventHandler OnPreTransfer;
+        event _IDynamicTwainEvents_OnPreAllTransfersEventHandler OnPreAllTransfers;
+        event _IDynamicTwainEvents_OnPostAllTransfersEventHandler OnPostAllTransfers;
+        event _IDynamicTwainEvents_OnTransferErrorEventHandler OnTransferError;
+        event _IDynamicTwainEvents_OnTransferCancelledEventHandler OnTransferCancelled;
+    }
+
+    /// <summary>
     /// Event provider class for _IDynamicTwainEvents_Event interface.
     /// </summary>
     internal sealed class _IDynamicTwainEvents_EventProvider : _IDynamicTwainEvents_Event, IDisposable
@@ -580,14 +597,93 @@ namespace DYNAMICTWAINCTRLLib {
             m_ConnectionPointContainer = (global::System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)@container;
         }
 
+        event _IDynamicTwainEvents_OnPostTransferEventHandler _IDynamicTwainEvents_Event.OnPostTransfer
+        {
+            add { add_OnPostTransfer(value); }
+            remove { remove_OnPostTransfer(value); }
+        }
+
+        event _IDynamicTwainEvents_OnPreTransferEventHandler _IDynamicTwainEvents_Event.OnPreTransfer
+        {
+            add { add_OnPreTransfer(value); }
+            remove { remove_OnPreTransfer(value); }
+        }
+
+        event _IDynamicTwainEvents_OnPreAllTransfersEventHandler _IDynamicTwainEvents_Event.OnPreAllTransfers
+        {
+            add { add_OnPreAllTransfers(value); }
+            remove { remove_OnPreAllTransfers(value); }
+        }
+
+        event _IDynamicTwainEvents_OnPostAllTransfersEventHandler _IDynamicTwainEvents_Event.OnPostAllTransfers
+        {
+            add { add_OnPostAllTransfers(value); }
+            remove { remove_OnPostAllTransfers(value); }
+        }
+
+        event _IDynamicTwainEvents_OnTransferErrorEventHandler _IDynamicTwainEvents_Event.OnTransferError
+        {
+            add { add_OnTransferError(value); }
+            remove { remove_OnTransferError(value); }
+        }
+
+        event _IDynamicTwainEvents_OnTransferCancelledEventHandler _IDynamicTwainEvents_Event.OnTransferCancelled
+        {
+            add { add_OnTransferCancelled(value); }
+            remove { remove_OnTransferCancelled(value); }
+        }
+
+        /// <summary>
+        /// Clean up event helpers: unadvises every sink still listed and releases the connection
+        /// point. Errors from a control that has already gone are ignored.
+        /// </summary>
+        ~_IDynamicTwainEvents_EventProvider()
+        {
+            Cleanup();
+        }
+
+        private void Cleanup()
+        {
+            global::System.Threading.Monitor.Enter(this);
+            try
+            {
+                if (m_ConnectionPoint != null)
+                {
+                    foreach (_IDynamicTwainEvents_SinkHelper iDynamicTwainEvents_SinkHelper in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(iDynamicTwainEvents_SinkHelper.m_dwCookie);
+                    global::System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                    m_ConnectionPoint = null;
+                    m_aEventSinkHelpers = null;
+                }
+            }
+            catch (Exception)
+            {
+            }
+            finally
+            {
+                global::System.Threading.Monitor.Exit(this);
+            }
+        }
+
         /// <summary>
         /// Clean up event helpers
         /// </summary>
         public void Dispose()
         {
-            this.Finalize();
+            Cleanup();
             GC.SuppressFinalize(this);
         }
+    }
+
+    /// <summary>
+    /// The control's coclass interface: IDynamicTwain with its events. "new DynamicTwain()"
+    /// creates a DynamicTwainClass.
+    /// </summary>
+    [global::System.Runtime.InteropServices.Guid("E12F64B2-C13F-42E3-9B0A-E9BE9DEC2C49")]
+    [global::System.Runtime.InteropServices.CoClass(typeof(DynamicTwainClass))]
+    [global::System.Runtime.InteropServices.ComImport]
+    public interface DynamicTwain : IDynamicTwain, _IDynamicTwainEvents_Event
+    {
     }
 
     /// <summary>
@@ -607,6 +703,50 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.InteropServices.DispId(1)]
         public virtual extern bool AcquireImage();
+
+        [global::System.Runtime.InteropServices.DispId(2)]
+        public virtual extern string Manufacturer
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(3)]
+        public virtual extern string ProductFamily
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(4)]
+        public virtual extern string ProductName
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(5)]
+        public virtual extern string VersionInfo
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
 
         /// <summary>
         /// Opens the source manager.
@@ -650,12 +790,41 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.InteropServices.DispId(11)]
         public virtual extern bool SelectSource();
 
+        [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [return: MarshalAs(UnmanagedType.BStr)]
+        [global::System.Runtime.InteropServices.DispId(12)]
+        [global::System.Runtime.CompilerServices.SpecialName]
+        public virtual extern string get_SourceNameItems([In] short Index);
+
         /// <summary>
         /// Selects the data source by its index in the list of available sources.
         /// </summary>
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.InteropServices.DispId(13)]
         public virtual extern bool SelectSourceByIndex([In] short Index);
+
+        [global::System.Runtime.InteropServices.DispId(14)]
+        public virtual extern string DefaultSourceName
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(15)]
+        public virtual extern string CurrentSourceName
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(16)]
+        public virtual extern short SourceCount
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
 
         /// <summary>
         /// Opens the selected scanner.
@@ -671,12 +840,112 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool CloseSource();
 
+        [global::System.Runtime.InteropServices.DispId(20)]
+        public virtual extern float ImageXResolution
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(21)]
+        public virtual extern float ImageYResolution
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(22)]
+        public virtual extern int ImageWidth
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(23)]
+        public virtual extern int ImageLength
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(26)]
+        public virtual extern short ImageBitsPerPixel
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(28)]
+        public virtual extern enumTW_PIXEL_TYPE ImagePixelType
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(30)]
+        public virtual extern float ImageLayoutFrameLeft
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(31)]
+        public virtual extern float ImageLayoutFrameRight
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(32)]
+        public virtual extern float ImageLayoutFrameTop
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(33)]
+        public virtual extern float ImageLayoutFrameBottom
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(34)]
+        public virtual extern int ImageLayoutDocumentNumber
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(35)]
+        public virtual extern int ImageLayoutPageNumber
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(36)]
+        public virtual extern int ImageLayoutFrameNumber
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
         /// <summary>
         /// Queries whether the source supports the given message for a capability.
         /// </summary>
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.InteropServices.DispId(37)]
         public virtual extern bool CapIfSupported([In] enumTW_MESSAGETYPE MessageType);
+
+        [global::System.Runtime.InteropServices.DispId(38)]
+        public virtual extern enumTW_CAP Capability
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
 
         /// <summary>
         /// Retrieves the current value of a capability from the source.
@@ -713,6 +982,74 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool CapReset();
 
+        [global::System.Runtime.InteropServices.DispId(44)]
+        public virtual extern enumTW_CAPTYPE CapType
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(45)]
+        public virtual extern double CapMinValue
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(46)]
+        public virtual extern double CapMaxValue
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(47)]
+        public virtual extern double CapStepSize
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(48)]
+        public virtual extern double CapDefaultValue
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(49)]
+        public virtual extern double CapCurrentValue
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(50)]
+        public virtual extern int CapCurrentIndex
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(51)]
+        public virtual extern int CapDefaultIndex
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
         /// <summary>
         /// Gets the capability item at the given index.
         /// </summary>
@@ -745,6 +1082,35 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.CompilerServices.SpecialName]
         public virtual extern void set_CapItemsString([In] int Index, [In] [MarshalAs(UnmanagedType.BStr)] string pVal);
+
+        [global::System.Runtime.InteropServices.DispId(54)]
+        public virtual extern int CapNumItems
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(55)]
+        public virtual extern double CapValue
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(56)]
+        public virtual extern string CapValueString
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
 
         /// <summary>
         /// Gets the left edge of the specified frame.
@@ -781,6 +1147,46 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.InteropServices.DispId(61)]
         public virtual extern bool CapSetFrame([In] short Index, [In] float Left, [In] float Top, [In] float Right, [In] float Bottom);
 
+        [global::System.Runtime.InteropServices.DispId(62)]
+        public virtual extern enumERROR_CODE ErrorCode
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(63)]
+        public virtual extern string ErrorString
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(68)]
+        public virtual extern enumTW_TRANSFERMODE TransferMode
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(70)]
+        public virtual extern short PendingXfers
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(83)]
+        public virtual extern short JPEGQuality
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
         /// <summary>
         /// Sets the file name and format used for file transfers.
         /// </summary>
@@ -797,6 +1203,138 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.InteropServices.DispId(92)]
         public virtual extern string get_CapDescription(short CapName, short CapValue);
 
+        [global::System.Runtime.InteropServices.DispId(95)]
+        public virtual extern bool IfDisableSourceAfterAcquire
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(96)]
+        public virtual extern bool IfDuplexEnabled
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(97)]
+        public virtual extern bool IfFeederEnabled
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(98)]
+        public virtual extern bool IfFeederLoaded
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(100)]
+        public virtual extern float Brightness
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(103)]
+        public virtual extern float Contrast
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(105)]
+        public virtual extern int DataSourceStatus
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(106)]
+        public virtual extern int Duplex
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(107)]
+        public virtual extern bool IfPaperDetectable
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(108)]
+        public virtual extern short BitDepth
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(109)]
+        public virtual extern short PixelType
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(110)]
+        public virtual extern short Unit
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(111)]
+        public virtual extern short PixelFlavor
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(112)]
+        public virtual extern bool IfAutoScan
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(113)]
+        public virtual extern bool IfDeviceOnline
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(114)]
+        public virtual extern bool IfUIControllable
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
         /// <summary>
         /// Rewinds the current page.
         /// </summary>
@@ -810,6 +1348,96 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.InteropServices.DispId(116)]
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool FeedPage();
+
+        [global::System.Runtime.InteropServices.DispId(117)]
+        public virtual extern short PageSize
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(118)]
+        public virtual extern float Resolution
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(119)]
+        public virtual extern bool IfShowIndicator
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(121)]
+        public virtual extern bool IfShowUI
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(122)]
+        public virtual extern bool IfModalUI
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(124)]
+        public virtual extern bool IfTiffMultiPage
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(125)]
+        public virtual extern bool IfAutoBright
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(126)]
+        public virtual extern bool IfAutoFeed
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(127)]
+        public virtual extern bool IfThrowException
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(128)]
+        public virtual extern short XferCount
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
 
         /// <summary>
         /// Saves to a PNG file.
@@ -853,6 +1481,31 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern bool CutToClipboard();
 
+        [global::System.Runtime.InteropServices.DispId(142)]
+        public virtual extern int hDIB
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(143)]
+        [global::System.Runtime.InteropServices.ComAliasName("stdole.IPictureDisp")]
+        public virtual extern object Picture
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.Interface)]
+            get;
+        }
+
+        [global::System.Runtime.InteropServices.DispId(144)]
+        public virtual extern enumTIFFCompressionType TIFFCompressionType
+        {
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
         /// <summary>
         /// Gets the image layout on the selected source.
         /// </summary>
@@ -880,5 +1533,17 @@ namespace DYNAMICTWAINCTRLLib {
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.InteropServices.DispId(148)]
         public virtual extern bool GetDefaultImageLayout(out float pLeft, out float pTop, out float pRight, out float pBottom);
+
+        public virtual extern event _IDynamicTwainEvents_OnPostTransferEventHandler OnPostTransfer;
+
+        public virtual extern event _IDynamicTwainEvents_OnPreTransferEventHandler OnPreTransfer;
+
+        public virtual extern event _IDynamicTwainEvents_OnPreAllTransfersEventHandler OnPreAllTransfers;
+
+        public virtual extern event _IDynamicTwainEvents_OnPostAllTransfersEventHandler OnPostAllTransfers;
+
+        public virtual extern event _IDynamicTwainEvents_OnTransferErrorEventHandler OnTransferError;
+
+        public virtual extern event _IDynamicTwainEvents_OnTransferCancelledEventHandler OnTransferCancelled;
     }
 }
