@@ -1406,6 +1406,34 @@ namespace AxDYNAMICTWAINCTRLLib
 		}
 
 		/// <summary>
+		/// Off Windows, AxHost can host no ActiveX control: no window is made, and the control's
+		/// object is created from the class that the application settings name under its CLSID,
+		/// as the registry does on Windows. Its events reach the multicaster directly.
+		/// </summary>
+		protected override void CreateHandle()
+		{
+			if (Environment.OSVersion.Platform == PlatformID.Win32NT)
+			{
+				base.CreateHandle();
+				return;
+			}
+			if (ocx != null)
+				return;
+			object control = Activator.CreateInstance(Type.GetType(System.Configuration.ConfigurationManager.AppSettings["{6198b9a6-1849-4a45-8c7b-a7f4d2c27c51}"], true));
+			if (control is System.Runtime.Remoting.Proxies.RealProxy)
+				control = ((System.Runtime.Remoting.Proxies.RealProxy)control).GetTransparentProxy();
+			ocx = (DYNAMICTWAINCTRLLib.IDynamicTwain) control;
+			eventMulticaster = new AxDynamicTwainEventMulticaster(this);
+			DYNAMICTWAINCTRLLib._IDynamicTwainEvents_Event events = (DYNAMICTWAINCTRLLib._IDynamicTwainEvents_Event) control;
+			events.OnPostTransfer += eventMulticaster.OnPostTransfer;
+			events.OnPreTransfer += eventMulticaster.OnPreTransfer;
+			events.OnPreAllTransfers += eventMulticaster.OnPreAllTransfers;
+			events.OnPostAllTransfers += eventMulticaster.OnPostAllTransfers;
+			events.OnTransferError += eventMulticaster.OnTransferError;
+			events.OnTransferCancelled += eventMulticaster.OnTransferCancelled;
+		}// CreateHandle
+
+		/// <summary>
 		/// Connects the COM event interface to a multicaster that forwards the control's events to
 		/// the Raise methods below. All exceptions are swallowed here. If the connection fails,
 		/// cookie stays null and the events stay silent.
