@@ -107,4 +107,11 @@ Module m1Public
         tmpFile = New System.IO.FileInfo(FileFullPath)
         Return tmpFile.Exists
     End Function
+    ''' <summary>
+    ''' Removes a deleted document's page image. Sending it to the recycle bin fails on Mono, so
+    ''' the file is deleted.
+    ''' </summary>
+    Sub Recycle(ByVal FileFullPath As String)
+        Kill(FileFullPath)
+    End Sub
 End Module
