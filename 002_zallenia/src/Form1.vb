@@ -104,6 +104,7 @@ Public Class Form1
         ' into the new file.
         PictureBox1.Image = Nothing
         scanvar = 0
+        f = 0
     End Sub
 
     ''' <summary>
@@ -246,11 +247,11 @@ Public Class Form1
 
     End Sub
 
-    Private Sub RadioButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.Click
         x = 2
     End Sub
 
-    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
         x = 1
     End Sub
     ''' <summary>
@@ -326,7 +327,7 @@ Public Class Form1
         ' file naming rule.
         Dim abc As Integer = ds.Tables(0).Rows(0)("hm").ToString
         TextBox1.Text = ds.Tables(0).Rows(0)("document_address").ToString
-        DateTimePicker1.Text = ds.Tables(0).Rows(0)("document_date").ToString
+        DateTimePicker1.Value = ds.Tables(0).Rows(0)("document_date")
         TextBox2.Text = ds.Tables(0).Rows(0)("d_number").ToString
 
         Dim kz As Object
@@ -335,7 +336,7 @@ Public Class Form1
 
         If kz = 2 Then
             RadioButton2.Checked = True
-        ElseIf kz = 3 Then
+        ElseIf kz = 1 Then
             RadioButton1.Checked = True
         End If
 
@@ -438,8 +439,9 @@ Public Class Form1
 
 
             ' updatef records how many pages were already on disk, so Button6 copies only
-            ' pages added after this load.
+            ' pages added after this load; wh False takes that branch.
             updatef = (abc)
+            wh = False
             f = (abc)
             ' With scanvar = hm + 1 and f = hm, both save branches (scanvar - 1 or f) write
             ' back the same hm.
@@ -484,6 +486,7 @@ Public Class Form1
                 ' A Bitmap built from a file keeps that file open until disposed. The shown
                 ' image is released before its file is recycled below.
                 PictureBox1.Image.Dispose()
+                PictureBox1.Image = Nothing
                 ExQuery("Delete")
             Else
                 Exit Sub
@@ -661,16 +664,16 @@ Public Class Form1
 
                 Label9.Text = ds.Tables(0).Rows(0)("document_number").ToString
                 TextBox1.Text = ds.Tables(0).Rows(0)("document_address").ToString
-                DateTimePicker1.Text = ds.Tables(0).Rows(0)("document_date").ToString
+                DateTimePicker1.Value = ds.Tables(0).Rows(0)("document_date")
                 TextBox2.Text = ds.Tables(0).Rows(0)("d_number").ToString
 
                 Dim kz As String
 
                 kz = ds.Tables(0).Rows(0)("document_case").ToString
 
-                If kz = CStr(1) Then
+                If kz = CStr(2) Then
                     RadioButton2.Checked = True
-                ElseIf kz = CStr(2) Then
+                ElseIf kz = CStr(1) Then
                     RadioButton1.Checked = True
                 End If
 
@@ -705,6 +708,7 @@ Public Class Form1
                 End If
             Else
                 MsgBox("المستند غير مخزن في المنظومة", MsgBoxStyle.Information, "ملاحظة")
+                Exit Sub
 
             End If
             s = "select * from files where name='"
@@ -840,6 +844,25 @@ Public Class Form1
 
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
 
+    End Sub
+
+    ''' <summary>
+    ''' Scans a page into a new temporary file. The first page is the main image and each further
+    ''' press adds a page, counted by scanvar as save, update, remove and view read them.
+    ''' </summary>
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        wh = False
+        strFileName = Path.GetTempFileName()
+        Twain.TransferMode = DYNAMICTWAINCTRLLib.enumTW_TRANSFERMODE.TWSX_FILE
+        If Twain.SetFileXferInfo(strFileName, DYNAMICTWAINCTRLLib.enumTW_FILEFORMAT.TWFF_JFIF) AndAlso Twain.AcquireImage() Then
+            extb(scanvar) = strFileName
+            If scanvar = 0 Then
+                ListBox2.Items.Add("النسخة الاصلية")
+            Else
+                ListBox2.Items.Add(scanvar)
+            End If
+            scanvar += 1
+        End If
     End Sub
 
     Private Sub Twain_OnPostTransfer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Twain.OnPostTransfer
