@@ -8,8 +8,9 @@ namespace AxDYNAMICTWAINCTRLLib
 	/// Hosts the scanner ActiveX control through AxHost. The GUID in the ClsidAttribute and the one
 	/// passed to the base constructor must stay identical, or the designer and the runtime would
 	/// create different controls. Every member forwards to ocx, which stays null until
-	/// AttachInterfaces has run. A call made before that, or after the interface cast has failed,
-	/// throws InvalidActiveXStateException instead of a NullReferenceException.
+	/// AttachInterfaces (off Windows, CreateHandle) has run. A call made before that, or after the
+	/// interface cast has failed, throws InvalidActiveXStateException instead of a
+	/// NullReferenceException.
 	/// </summary>
 	[DesignTimeVisible(true)]
 	[AxHost.ClsidAttribute("{6198b9a6-1849-4a45-8c7b-a7f4d2c27c51}")]
@@ -17,8 +18,8 @@ namespace AxDYNAMICTWAINCTRLLib
 	public class AxDynamicTwain : AxHost
 	{
 		/// <summary>
-		/// Set only by AttachInterfaces. It is null before the control's handle and underlying
-		/// object exist.
+		/// Set by AttachInterfaces, or off Windows by CreateHandle. It is null before the control's
+		/// handle and underlying object exist.
 		/// </summary>
 		private DYNAMICTWAINCTRLLib.IDynamicTwain ocx = null;
 		private AxDynamicTwainEventMulticaster eventMulticaster = null;
@@ -1064,9 +1065,9 @@ namespace AxDYNAMICTWAINCTRLLib
 		}// TIFFCompressionType
 
 		/// <summary>
-		/// These events only fire if CreateSink managed to connect the event sink. Because
-		/// CreateSink swallows its failures, a failed connection means the handlers simply never
-		/// run, with no error.
+		/// These events only fire if CreateSink (off Windows, CreateHandle) managed to connect the
+		/// event sink. Because CreateSink swallows its failures, a failed connection means the
+		/// handlers simply never run, with no error.
 		/// </summary>
 		public event EventHandler OnPostTransfer;
 		public event EventHandler OnPreTransfer;

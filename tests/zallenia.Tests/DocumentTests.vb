@@ -51,10 +51,11 @@ Public Class DocumentTests
     End Function
 
     ''' <summary>
-    ''' The saved document opened from the tree of the documents screen as the next run shows it.
+    ''' The saved document opened from the tree of the documents screen, as the next run shows it
+    ''' or on the screen that saved it.
     ''' </summary>
-    Private Shared Function OpenFromTree() As Form1
-        Dim f As Form1 = OpenForm1(False)
+    Private Shared Function OpenFromTree(Optional ByVal f As Form1 = Nothing) As Form1
+        If f Is Nothing Then f = OpenForm1(False)
         Act(Sub() f.TreeView1.SelectedNode = f.TreeView1.Nodes(0).Nodes(0).Nodes(0))
         Assert.Equal({"2"}, DoubleClick(f.TreeView1))
         Return f
@@ -167,8 +168,13 @@ Public Class DocumentTests
 
     <Fact>
     Public Sub Opening_a_document_from_the_tree_shows_it_with_its_pages()
-        Saved()
-        Dim f As Form1 = OpenFromTree()
+        Dim f As Form1 = Saved()
+        Act(Sub()
+                f.clear()
+                f.RadioButton2.PerformClick()
+                f.PictureBox1.Image = Nothing
+            End Sub)
+        OpenFromTree(f)
         Assert.Equal({"موضوع", "ر-1", "جهة", "1"}, Run(Function() {f.TextBox1.Text, f.TextBox2.Text, f.ComboBox2.Text, f.Label9.Text}))
         Assert.Equal(Today.AddDays(-1), Run(Function() f.DateTimePicker1.Value.Date))
         Assert.True(Run(Function() f.RadioButton1.Checked))
@@ -199,20 +205,26 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Update_stores_the_changes_and_copies_only_the_pages_added()
-        Saved()
-        Dim f As Form1 = OpenFromTree()
-        Run(Function()
+    Public Sub Update_stores_the_changes_of_a_document_opened_from_the_tree()
+        Dim f As Form1 = OpenFromTree(Saved())
+        Act(Sub()
                 f.TextBox1.Text = "موضوع 2"
                 f.ListBox1.SelectedIndex = 0
-                Return 0
-            End Function)
+            End Sub)
         Click(f.Button4)
+        Assert.Equal({"هل انت متاكدمن التعديل", "تمت عملية التعديل بنجاح", "2", "2"}, Click(f.Button6))
+        Dim row As DataRow = Query("select * from main").Rows(0)
+        Assert.Equal({"موضوع 2", "2", "1"}, {row("document_address").ToString(), row("hm").ToString(), row("document_case").ToString()})
+        Assert.Equal(0, Query("select * from pp").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Update_copies_only_the_pages_added_after_opening()
+        Saved()
+        Dim f As Form1 = OpenFromTree()
         Click(f.Button11)
         Assert.Equal({"هل انت متاكدمن التعديل", "تمت عملية التعديل بنجاح", "2", "3"}, Click(f.Button6))
-        Dim row As DataRow = Query("select * from main").Rows(0)
-        Assert.Equal({"موضوع 2", "3", "1"}, {row("document_address").ToString(), row("hm").ToString(), row("document_case").ToString()})
-        Assert.Equal(0, Query("select * from pp").Rows.Count)
+        Assert.Equal("3", Query("select hm from main").Rows(0)("hm").ToString())
         Using added As Image = Image.FromFile(Page("11(3).jpg")), kept As Image = Image.FromFile(Page("11(1).jpg"))
             Assert.Equal({850, 41}, {added.Width, kept.Width})
         End Using
