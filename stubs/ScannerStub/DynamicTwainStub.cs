@@ -30,19 +30,14 @@ namespace ScannerStub
             IMethodCallMessage call = (IMethodCallMessage)msg;
             string name = call.MethodName;
             object result = null;
-            if (name.StartsWith("add_") || name.StartsWith("remove_"))
+            if (name.StartsWith("add_"))
             {
-                string evt = name.Substring(name.IndexOf('_') + 1);
                 Delegate current;
-                handlers.TryGetValue(evt, out current);
-                handlers[evt] = name.StartsWith("add_")
-                    ? Delegate.Combine(current, (Delegate)call.Args[0])
-                    : Delegate.Remove(current, (Delegate)call.Args[0]);
+                handlers.TryGetValue(name.Substring(4), out current);
+                handlers[name.Substring(4)] = Delegate.Combine(current, (Delegate)call.Args[0]);
             }
             else if (name == "set_TransferMode")
                 transferMode = (enumTW_TRANSFERMODE)call.Args[0];
-            else if (name == "get_TransferMode")
-                result = transferMode;
             else if (name == "SetFileXferInfo")
             {
                 fileName = (string)call.Args[0];
