@@ -32,9 +32,10 @@ namespace ScannerStub
             object result = null;
             if (name.StartsWith("add_"))
             {
+                string evt = name.Substring(4);
                 Delegate current;
-                handlers.TryGetValue(name.Substring(4), out current);
-                handlers[name.Substring(4)] = Delegate.Combine(current, (Delegate)call.Args[0]);
+                handlers.TryGetValue(evt, out current);
+                handlers[evt] = Delegate.Combine(current, (Delegate)call.Args[0]);
             }
             else if (name == "set_TransferMode")
                 transferMode = (enumTW_TRANSFERMODE)call.Args[0];

@@ -2,10 +2,6 @@ Imports System.IO
 
 Public Class DocumentTests
 
-    Private Shared Function Texts(ByVal box As ListBox) As String()
-        Return Run(Function() box.Items.Cast(Of Object)().Select(Function(item) item.ToString()).ToArray())
-    End Function
-
     Private Shared Function Page(ByVal name As String) As String
         Return Application.StartupPath & "\images\" & name
     End Function
@@ -80,9 +76,9 @@ Public Class DocumentTests
 
         Act(Sub() f.ComboBox1.SelectedItem = "ملف")
         Assert.Equal("6", Run(Function() f.Label9.Text))
-        Assert.Equal({"جهة"}, Run(Function() f.ComboBox2.Items.Cast(Of String)().ToArray()))
+        Assert.Equal({"جهة"}, Texts(f.ComboBox2.Items))
         Act(Sub() f.ComboBox2.SelectedIndex = 0)
-        Assert.Equal({"نسخة"}, Run(Function() f.ComboBox3.Items.Cast(Of String)().ToArray()))
+        Assert.Equal({"نسخة"}, Texts(f.ComboBox3.Items))
 
         Act(Sub() f.ComboBox1.SelectedItem = "ملف 2")
         Assert.Equal("1", Run(Function() f.Label9.Text))
@@ -93,12 +89,12 @@ Public Class DocumentTests
         Dim f As Form1 = Ready()
         Assert.Empty(Click(f.Button3))
         Assert.Equal({"تم اختيار الصورة الي"}, Click(f.Button3))
-        Assert.Equal({"نسخة"}, Texts(f.ListBox1))
+        Assert.Equal({"نسخة"}, Texts(f.ListBox1.Items))
 
         Assert.Equal({"الرجاء اختيار العنصر المراد حذفة"}, Click(f.Button4))
         Act(Sub() f.ListBox1.SelectedIndex = 0)
         Assert.Empty(Click(f.Button4))
-        Assert.Empty(Texts(f.ListBox1))
+        Assert.Empty(Texts(f.ListBox1.Items))
     End Sub
 
     <Fact>
@@ -110,7 +106,7 @@ Public Class DocumentTests
         Click(f.Button7, files(1))
         Assert.Equal({"تم اختيار الصوره مسبقا"}, Click(f.Button7, files(1)))
         Click(f.Button7, files(2))
-        Assert.Equal({"النسخة الاصلية", "1", "2"}, Texts(f.ListBox2))
+        Assert.Equal({"النسخة الاصلية", "1", "2"}, Texts(f.ListBox2.Items))
         Assert.Equal(42, Run(Function() f.PictureBox1.Image.Width))
 
         Act(Sub() f.ListBox2.SelectedIndex = 0)
@@ -119,7 +115,7 @@ Public Class DocumentTests
 
         Act(Sub() f.ListBox2.SelectedIndex = 1)
         Click(f.Button15)
-        Assert.Equal({"النسخة الاصلية", "2"}, Texts(f.ListBox2))
+        Assert.Equal({"النسخة الاصلية", "2"}, Texts(f.ListBox2.Items))
         Act(Sub() f.ListBox2.SelectedIndex = 1)
         DoubleClick(f.ListBox2)
         Assert.Equal(42, Run(Function() f.PictureBox1.Image.Width))
@@ -178,8 +174,8 @@ Public Class DocumentTests
         Assert.Equal({"موضوع", "ر-1", "جهة", "1"}, Run(Function() {f.TextBox1.Text, f.TextBox2.Text, f.ComboBox2.Text, f.Label9.Text}))
         Assert.Equal(Today.AddDays(-1), Run(Function() f.DateTimePicker1.Value.Date))
         Assert.True(Run(Function() f.RadioButton1.Checked))
-        Assert.Equal({"نسخة"}, Texts(f.ListBox1))
-        Assert.Equal({"النسخة الاصلية", "1", "2"}, Texts(f.ListBox2))
+        Assert.Equal({"نسخة"}, Texts(f.ListBox1.Items))
+        Assert.Equal({"النسخة الاصلية", "1", "2"}, Texts(f.ListBox2.Items))
         Assert.Equal(40, Run(Function() f.PictureBox1.Image.Width))
         Assert.Equal(Page("11(2).jpg"), extb(2))
     End Sub
@@ -196,8 +192,8 @@ Public Class DocumentTests
         Assert.Empty(Click(f.Button12))
         Assert.Equal({"موضوع", "ر-1", "جهة"}, Run(Function() {f.TextBox1.Text, f.TextBox2.Text, f.ComboBox2.Text}))
         Assert.True(Run(Function() f.RadioButton1.Checked))
-        Assert.Equal({"نسخة"}, Texts(f.ListBox1))
-        Assert.Equal({"النسخة الاصلية", "1", "2"}, Texts(f.ListBox2))
+        Assert.Equal({"نسخة"}, Texts(f.ListBox1.Items))
+        Assert.Equal({"النسخة الاصلية", "1", "2"}, Texts(f.ListBox2.Items))
         Assert.Equal(40, Run(Function() f1.PictureBox1.Image.Width))
 
         Act(Sub() f.TextBox3.Text = "7")
@@ -254,7 +250,7 @@ Public Class DocumentTests
         Fill(f, "موضوع", "ر-2")
         Click(f.Button13, files(0))
         Click(f.Button7, files(1))
-        Assert.Equal({"النسخة الاصلية", "1"}, Texts(f.ListBox2))
+        Assert.Equal({"النسخة الاصلية", "1"}, Texts(f.ListBox2.Items))
         Click(f.Button5)
         Assert.Equal("1", Query("select hm from main where file_number=2").Rows(0)("hm").ToString())
     End Sub

@@ -1,14 +1,10 @@
 Public Class ListScreenTests
 
-    Private Function Items(ByVal box As ComboBox) As String()
-        Return Run(Function() box.Items.Cast(Of Object)().Select(Function(item) item.ToString()).ToArray())
-    End Function
-
     <Fact>
     Public Sub Form2_adds_a_file_that_Form1_lists_and_shows_in_the_tree()
         Dim f As Form1 = OpenForm1()
         Assert.Empty(Click(f.Button1, "ملف O'Hara"))
-        Assert.Equal({"ملف O'Hara"}, Items(f.ComboBox1))
+        Assert.Equal({"ملف O'Hara"}, Texts(f.ComboBox1.Items))
         Assert.Equal("ملف O'Hara", Run(Function() f.TreeView1.Nodes(0).Nodes(0).Text))
     End Sub
 
@@ -18,7 +14,7 @@ Public Class ListScreenTests
         Click(f.Button1, "ملف")
         Click(f.Button2, "جهة")
         Act(Sub() f.ComboBox1.SelectedIndex = 0)
-        Assert.Equal({"جهة"}, Items(f.ComboBox2))
+        Assert.Equal({"جهة"}, Texts(f.ComboBox2.Items))
     End Sub
 
     <Fact>
@@ -29,7 +25,7 @@ Public Class ListScreenTests
         Click(f.Button10, "نسخة")
         Act(Sub() f.ComboBox1.SelectedIndex = 0)
         Act(Sub() f.ComboBox2.SelectedIndex = 0)
-        Assert.Equal({"نسخة"}, Items(f.ComboBox3))
+        Assert.Equal({"نسخة"}, Texts(f.ComboBox3.Items))
     End Sub
 
     <Fact>

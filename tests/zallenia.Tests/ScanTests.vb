@@ -12,7 +12,7 @@ Public Class ScanTests
 
         Click(f.Button11)
         Click(f.Button11)
-        Assert.Equal({"النسخة الاصلية", "1"}, Run(Function() f.ListBox2.Items.Cast(Of Object)().Select(Function(item) item.ToString()).ToArray()))
+        Assert.Equal({"النسخة الاصلية", "1"}, Texts(f.ListBox2.Items))
         Assert.Equal(New Size(850, 1100), Run(Function() f.PictureBox1.Image.Size))
         Using first As Image = Image.FromFile(extb(0)), second As Image = Image.FromFile(extb(1))
             Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, first.RawFormat.Guid)

@@ -85,6 +85,13 @@ Module Ui
         Return files
     End Function
 
+    ''' <summary>
+    ''' The items of a ComboBox or ListBox as the user reads them.
+    ''' </summary>
+    Function Texts(ByVal items As IList) As String()
+        Return Run(Function() items.Cast(Of Object)().Select(Function(item) item.ToString()).ToArray())
+    End Function
+
     Function Run(Of T)(ByVal work As Func(Of T)) As T
         Return CType(host.Invoke(work), T)
     End Function
