@@ -532,6 +532,7 @@ Public Class Form1
 
             MsgBox("تمت عملية الحذف بنجاح")
             clear()
+            showtree()
         End If
     End Sub
 
@@ -1010,6 +1011,7 @@ Public Class Form1
         TextBox1.Clear()
         TextBox2.Clear()
         RadioButton1.Checked = True
+        x = 1
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
     End Sub

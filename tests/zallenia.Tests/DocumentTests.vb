@@ -32,7 +32,8 @@ Public Class DocumentTests
     End Function
 
     ''' <summary>
-    ''' An important document with a copy recipient, a main image and two attachments, saved.
+    ''' A document with a copy recipient, a main image and two attachments, saved with the
+    ''' nature that the file choice shows.
     ''' </summary>
     Private Shared Function Saved() As Form1
         Dim f As Form1 = Ready()
@@ -41,7 +42,6 @@ Public Class DocumentTests
         Click(f.Button13, files(0))
         Click(f.Button7, files(1))
         Click(f.Button7, files(2))
-        Act(Sub() f.RadioButton1.PerformClick())
         Assert.Equal({"تمت عملية الاضافة بنجاح"}, Click(f.Button5))
         Return f
     End Function
@@ -150,7 +150,8 @@ Public Class DocumentTests
 
     <Fact>
     Public Sub Save_stores_the_document_its_copy_recipients_and_pages()
-        Saved()
+        Dim f As Form1 = Saved()
+        Assert.True(Run(Function() f.RadioButton1.Checked))
         Dim row As DataRow = Query("select * from main").Rows(0)
         Assert.Equal({"1", "1", "موضوع", "ر-1", "1", "1", "2"}, {"file_number", "document_number", "document_address", "d_number", "document_case", "few", "hm"}.Select(Function(column) row(column).ToString()).ToArray())
         Assert.Equal(Today.AddDays(-1), row("document_date"))
@@ -238,6 +239,7 @@ Public Class DocumentTests
         Assert.Equal(0, Query("select * from pp").Rows.Count)
         Assert.False({"11.jpg", "11(1).jpg", "11(2).jpg"}.Any(Function(name) File.Exists(Page(name))))
         Assert.Null(Run(Function() f.PictureBox1.Image))
+        Assert.Equal(0, Run(Function() f.TreeView1.Nodes(0).Nodes(0).Nodes.Count))
     End Sub
 
     <Fact>
@@ -251,8 +253,9 @@ Public Class DocumentTests
         Click(f.Button13, files(0))
         Click(f.Button7, files(1))
         Assert.Equal({"النسخة الاصلية", "1"}, Texts(f.ListBox2.Items))
+        Act(Sub() f.RadioButton2.PerformClick())
         Click(f.Button5)
-        Assert.Equal("1", Query("select hm from main where file_number=2").Rows(0)("hm").ToString())
+        Assert.Equal("1 2", String.Join(" ", Query("select hm, document_case from main where file_number=2").Rows(0).ItemArray))
     End Sub
 
 End Class
