@@ -193,7 +193,7 @@ Public Class Form1
         s = s & "(" & c
         s = s & " ," & Val(Label9.Text)
         s = s & ",'" & Replace(TextBox1.Text, "'", "''") & "'"
-        s = s & ",#" & Format(DateTimePicker1.Value, "d") & "#"
+        s = s & ",#" & DateTimePicker1.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "#"
         s = s & ",'" & Replace(TextBox2.Text, "'", "''") & "'"
         s = s & "," & x
         s = s & "," & m
@@ -297,7 +297,7 @@ Public Class Form1
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
         Dim xxx As TreeNode = sender.selectednode
-        If sender.selectednode IsNot Nothing Then
+        If sender.selectednode IsNot Nothing AndAlso xxx.Level = 2 Then
             If Not (xxx.Parent.Text = " ") Then
                 ComboBox1.Text = xxx.Parent.Text
             End If
@@ -367,6 +367,7 @@ Public Class Form1
                     ListBox1.Items.Add((ds1.Tables(0).Rows(0)("name").ToString))
                 End If
             Next
+        End If
             ' If the main image file is missing, the method returns before ListBox2 and the
             ' page counters are set.
             Dim strs1(4) As String
@@ -446,7 +447,6 @@ Public Class Form1
             ' With scanvar = hm + 1 and f = hm, both save branches (scanvar - 1 or f) write
             ' back the same hm.
             scanvar = CInt(abc + 1)
-        End If
     End Sub
 
     ''' <summary>
@@ -485,7 +485,7 @@ Public Class Form1
             If r = 6 Then
                 ' A Bitmap built from a file keeps that file open until disposed. The shown
                 ' image is released before its file is recycled below.
-                PictureBox1.Image.Dispose()
+                If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
                 PictureBox1.Image = Nothing
                 ExQuery("Delete")
             Else
@@ -563,7 +563,7 @@ Public Class Form1
         ' document_case is taken from the radio buttons, 1 for RadioButton1 and 2 for
         ' RadioButton2.
         s = "Update main set document_address='" & Replace(TextBox1.Text, "'", "''")
-        s += ("', document_date=#" & (Format(DateTimePicker1.Value, "d")))
+        s += ("', document_date=#" & (DateTimePicker1.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)))
         s += ("#, few=" & m)
         s += (", d_number='" + Replace(TextBox2.Text, "'", "''") + "'")
         s = s & " , document_case=" & x
@@ -763,6 +763,11 @@ Public Class Form1
 
                 End If
             Next
+            ' The page counters are set as a document opened from the tree sets them.
+            updatef = hm1
+            wh = False
+            f = hm1
+            scanvar = hm1 + 1
         End If
     End Sub
 
@@ -903,6 +908,7 @@ Public Class Form1
             PictureBox1.Image = Image.FromFile(ofd.FileName)
             k = True
             test1 = True
+            f = 0
             extb(0) = ofd.FileName
 
         End If
@@ -1014,6 +1020,7 @@ Public Class Form1
         x = 1
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
+        scanvar = 0
     End Sub
 
 
@@ -1061,7 +1068,13 @@ Public Class Form1
                 ListBox2.Focus()
                 Exit Sub
             Else
-                ListBox2.Items.RemoveAt(ListBox2.SelectedIndex)
+                ' Later pages move down one place in extb and in the list, so item i stays page i.
+                Dim d As Integer = ListBox2.SelectedIndex
+                ListBox2.Items.RemoveAt(d)
+                For i = d To ListBox2.Items.Count - 1
+                    extb(i) = extb(i + 1)
+                    If i > 0 Then ListBox2.Items(i) = i
+                Next
                 ' scanvar and f drop together so either save branch still gives the highest
                 ' remaining index.
                 scanvar -= 1
@@ -1084,8 +1097,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Item 0 shows the main image. Other items hold their extb index as text, so numbering
-    ''' survives removals from the list.
+    ''' Item 0 shows the main image. Other items hold their extb index as text.
     ''' </summary>
     Private Sub ListBox2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox2.DoubleClick
         If ListBox2.SelectedIndex = 0 Then

@@ -57,6 +57,21 @@ Public Class DocumentTests
         Return f
     End Function
 
+    ''' <summary>
+    ''' Clicks the button as a user whose locale writes dates day first (Libya's Arabic).
+    ''' </summary>
+    Private Shared Function ClickDayFirst(ByVal button As Button) As List(Of String)
+        Return Act(Sub()
+                       Dim culture As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
+                       Globalization.CultureInfo.CurrentCulture = New Globalization.CultureInfo("ar-LY")
+                       Try
+                           button.PerformClick()
+                       Finally
+                           Globalization.CultureInfo.CurrentCulture = culture
+                       End Try
+                   End Sub)
+    End Function
+
     <Fact>
     Public Sub Choosing_a_file_proposes_the_next_number_and_fills_the_recipient_lists()
         Dim f As Form1 = OpenForm1()
@@ -115,10 +130,15 @@ Public Class DocumentTests
 
         Act(Sub() f.ListBox2.SelectedIndex = 1)
         Click(f.Button15)
-        Assert.Equal({"النسخة الاصلية", "2"}, Texts(f.ListBox2.Items))
+        Assert.Equal({"النسخة الاصلية", "1"}, Texts(f.ListBox2.Items))
         Act(Sub() f.ListBox2.SelectedIndex = 1)
         DoubleClick(f.ListBox2)
         Assert.Equal(42, Run(Function() f.PictureBox1.Image.Width))
+        Click(f.Button5)
+        Assert.Equal("1", Query("select hm from main").Rows(0)("hm").ToString())
+        Using saved As Image = Image.FromFile(Page("11(1).jpg"))
+            Assert.Equal(42, saved.Width)
+        End Using
     End Sub
 
     <Fact>
@@ -170,7 +190,11 @@ Public Class DocumentTests
                 f.clear()
                 f.RadioButton2.PerformClick()
                 f.PictureBox1.Image = Nothing
+                f.TreeView1.SelectedNode = f.TreeView1.Nodes(0)
             End Sub)
+        Assert.Empty(DoubleClick(f.TreeView1))
+        Act(Sub() f.TreeView1.SelectedNode = f.TreeView1.Nodes(0).Nodes(0))
+        Assert.Empty(DoubleClick(f.TreeView1))
         OpenFromTree(f)
         Assert.Equal({"موضوع", "ر-1", "جهة", "1"}, Run(Function() {f.TextBox1.Text, f.TextBox2.Text, f.ComboBox2.Text, f.Label9.Text}))
         Assert.Equal(Today.AddDays(-1), Run(Function() f.DateTimePicker1.Value.Date))
@@ -196,6 +220,8 @@ Public Class DocumentTests
         Assert.Equal({"نسخة"}, Texts(f.ListBox1.Items))
         Assert.Equal({"النسخة الاصلية", "1", "2"}, Texts(f.ListBox2.Items))
         Assert.Equal(40, Run(Function() f1.PictureBox1.Image.Width))
+        Assert.Equal({"هل انت متاكدمن التعديل", "تمت عملية التعديل بنجاح", "2", "2"}, Click(f.Button6))
+        Assert.Equal("2", Query("select hm from main").Rows(0)("hm").ToString())
 
         Act(Sub() f.TextBox3.Text = "7")
         Assert.Equal({"المستند غير مخزن في المنظومة"}, Click(f.Button12))
@@ -206,12 +232,14 @@ Public Class DocumentTests
         Dim f As Form1 = OpenFromTree(Saved())
         Act(Sub()
                 f.TextBox1.Text = "موضوع 2"
+                f.DateTimePicker1.Value = New Date(2026, 2, 3)
                 f.ListBox1.SelectedIndex = 0
             End Sub)
         Click(f.Button4)
-        Assert.Equal({"هل انت متاكدمن التعديل", "تمت عملية التعديل بنجاح", "2", "2"}, Click(f.Button6))
+        Assert.Equal({"هل انت متاكدمن التعديل", "تمت عملية التعديل بنجاح", "2", "2"}, ClickDayFirst(f.Button6))
         Dim row As DataRow = Query("select * from main").Rows(0)
         Assert.Equal({"موضوع 2", "2", "1"}, {row("document_address").ToString(), row("hm").ToString(), row("document_case").ToString()})
+        Assert.Equal(New Date(2026, 2, 3), row("document_date"))
         Assert.Equal(0, Query("select * from pp").Rows.Count)
     End Sub
 
@@ -229,6 +257,10 @@ Public Class DocumentTests
 
     <Fact>
     Public Sub Delete_asks_first_then_removes_the_document_and_its_page_files()
+        Dim blank As Form1 = Ready()
+        Click(blank.Button5)
+        Assert.Equal({"هل انت متاكدمن الحذف", "تمت عملية الحذف بنجاح"}, Click(blank.Button8))
+
         Saved()
         Dim f As Form1 = OpenFromTree()
         Assert.Equal({"هل انت متاكدمن الحذف"}, Click(f.Button8, "No"))
@@ -240,6 +272,13 @@ Public Class DocumentTests
         Assert.False({"11.jpg", "11(1).jpg", "11(2).jpg"}.Any(Function(name) File.Exists(Page(name))))
         Assert.Null(Run(Function() f.PictureBox1.Image))
         Assert.Equal(0, Run(Function() f.TreeView1.Nodes(0).Nodes(0).Nodes.Count))
+
+        Click(f.Button11)
+        Assert.Equal({"النسخة الاصلية"}, Texts(f.ListBox2.Items))
+        Click(f.Button13, Pages(1)(0))
+        Fill(f, "موضوع", "ر-3")
+        Click(f.Button5)
+        Assert.Equal("0", Query("select hm from main").Rows(0)("hm").ToString())
     End Sub
 
     <Fact>
@@ -253,9 +292,18 @@ Public Class DocumentTests
         Click(f.Button13, files(0))
         Click(f.Button7, files(1))
         Assert.Equal({"النسخة الاصلية", "1"}, Texts(f.ListBox2.Items))
-        Act(Sub() f.RadioButton2.PerformClick())
-        Click(f.Button5)
-        Assert.Equal("1 2", String.Join(" ", Query("select hm, document_case from main where file_number=2").Rows(0).ItemArray))
+        Act(Sub()
+                f.RadioButton2.PerformClick()
+                f.DateTimePicker1.Value = New Date(2026, 2, 3)
+            End Sub)
+        ClickDayFirst(f.Button5)
+        Dim row As DataRow = Query("select hm, document_case, document_date from main where file_number=2").Rows(0)
+        Assert.Equal("1 2", row("hm") & " " & row("document_case"))
+        Assert.Equal(New Date(2026, 2, 3), row("document_date"))
+
+        Act(Sub() f.TreeView1.SelectedNode = f.TreeView1.Nodes(0).Nodes(1).Nodes(0))
+        Assert.Equal({"1"}, DoubleClick(f.TreeView1))
+        Assert.Equal({"النسخة الاصلية", "1"}, Texts(f.ListBox2.Items))
     End Sub
 
 End Class
