@@ -1159,15 +1159,11 @@ namespace AxDYNAMICTWAINCTRLLib
 			return retVal;
 		}
 
-		/// <summary>
-		/// The value returned through the COM interface is explicitly cast to float before it is
-		/// returned.
-		/// </summary>
 		public virtual float CapGetFrameLeft(short index)
 		{
 			if (ocx == null) 
 				throw new AxHost.InvalidActiveXStateException("CapGetFrameLeft", AxHost.ActiveXInvokeKind.MethodInvoke);
-			float retVal =  (float)ocx.CapGetFrameLeft(index);
+			float retVal =  ocx.CapGetFrameLeft(index);
 			return retVal;
 		}
 
@@ -1175,7 +1171,7 @@ namespace AxDYNAMICTWAINCTRLLib
 		{
 			if (ocx == null) 
 				throw new AxHost.InvalidActiveXStateException("CapGetFrameRight", AxHost.ActiveXInvokeKind.MethodInvoke);
-			float retVal =  (float)ocx.CapGetFrameRight(index);
+			float retVal =  ocx.CapGetFrameRight(index);
 			return retVal;
 		}
 
@@ -1183,7 +1179,7 @@ namespace AxDYNAMICTWAINCTRLLib
 		{
 			if (ocx == null) 
 				throw new AxHost.InvalidActiveXStateException("CapGetFrameTop", AxHost.ActiveXInvokeKind.MethodInvoke);
-			float retVal =  (float)ocx.CapGetFrameTop(index);
+			float retVal =  ocx.CapGetFrameTop(index);
 			return retVal;
 		}
 
@@ -1191,7 +1187,7 @@ namespace AxDYNAMICTWAINCTRLLib
 		{
 			if (ocx == null) 
 				throw new AxHost.InvalidActiveXStateException("CapGetFrameBottom", AxHost.ActiveXInvokeKind.MethodInvoke);
-			float retVal =  (float)ocx.CapGetFrameBottom(index);
+			float retVal =  ocx.CapGetFrameBottom(index);
 			return retVal;
 		}
 
@@ -1379,8 +1375,7 @@ namespace AxDYNAMICTWAINCTRLLib
 		{
 			if (ocx == null) 
 				throw new AxHost.InvalidActiveXStateException("get_CapItems", AxHost.ActiveXInvokeKind.MethodInvoke);
-			// The result is explicitly cast to double before it is returned.
-			double retVal =  (double)ocx.get_CapItems(index);
+			double retVal =  ocx.get_CapItems(index);
 			return retVal;
 		}
 

@@ -1,4 +1,3 @@
-using AxDYNAMICTWAINCTRLLib;
 using DYNAMICTWAINCTRLLib;
 using System;
 using System.Runtime.InteropServices;

@@ -101,7 +101,7 @@ namespace DYNAMICTWAINCTRLLib {
     /// the event provider below.
     /// </summary>
     [global::System.Runtime.InteropServices.ComEventInterface(typeof(_IDynamicTwainEvents), typeof(_IDynamicTwainEvents_EventProvider))]
-    [global::System.Runtime.InteropServices.TypeLibType((short)(16))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisible(false)]
     public interface _IDynamicTwainEvents_Event
     {
@@ -151,7 +151,7 @@ namespace DYNAMICTWAINCTRLLib {
             // If the container has no such connection point, the call fails and the add that
             // triggered Init throws. No sink is then advised.
             m_ConnectionPointContainer.FindConnectionPoint(ref riid, out connectionPoint);
-            this.m_ConnectionPoint = (global::System.Runtime.InteropServices.ComTypes.IConnectionPoint)@connectionPoint;
+            this.m_ConnectionPoint = connectionPoint;
             // The list is created here and not in the constructor. Add and remove both treat a
             // null list as "no subscriptions".
             m_aEventSinkHelpers = new global::System.Collections.ArrayList();
@@ -215,7 +215,7 @@ namespace DYNAMICTWAINCTRLLib {
                             // Every sink holds exactly one delegate, so only sinks added for this
                             // event have this field set. Only the first sink whose delegate equals
                             // the handler is removed. A handler added twice needs two removes.
-                            if (iDynamicTwainEvents_SinkHelper.m_OnPostTransferDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnPostTransferDelegate.@Equals(handler))
+                            if (iDynamicTwainEvents_SinkHelper.m_OnPostTransferDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnPostTransferDelegate.Equals(handler))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(num);
                                 // Only the sink just found is unadvised, using the cookie stored
@@ -267,12 +267,10 @@ namespace DYNAMICTWAINCTRLLib {
                     this.Init();
                 _IDynamicTwainEvents_SinkHelper iDynamicTwainEvents_SinkHelper = new _IDynamicTwainEvents_SinkHelper();
                 int dwCookie = 0;
-                // The sink is passed as an object and reaches the control through its
-                // _IDynamicTwainEvents interface.
-                this.m_ConnectionPoint.Advise((object)iDynamicTwainEvents_SinkHelper, out dwCookie);
+                this.m_ConnectionPoint.Advise(iDynamicTwainEvents_SinkHelper, out dwCookie);
                 iDynamicTwainEvents_SinkHelper.m_dwCookie = dwCookie;
                 iDynamicTwainEvents_SinkHelper.m_OnPreTransferDelegate = handler;
-                this.m_aEventSinkHelpers.Add((object)iDynamicTwainEvents_SinkHelper);
+                this.m_aEventSinkHelpers.Add(iDynamicTwainEvents_SinkHelper);
             }
             finally
             {
@@ -298,7 +296,7 @@ namespace DYNAMICTWAINCTRLLib {
                         do
                         {
                             _IDynamicTwainEvents_SinkHelper iDynamicTwainEvents_SinkHelper = (_IDynamicTwainEvents_SinkHelper)this.m_aEventSinkHelpers[num];
-                            if (iDynamicTwainEvents_SinkHelper.m_OnPreTransferDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnPreTransferDelegate.@Equals(handler))
+                            if (iDynamicTwainEvents_SinkHelper.m_OnPreTransferDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnPreTransferDelegate.Equals(handler))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(num);
                                 this.m_ConnectionPoint.Unadvise(iDynamicTwainEvents_SinkHelper.m_dwCookie);
@@ -366,7 +364,7 @@ namespace DYNAMICTWAINCTRLLib {
                         do
                         {
                             _IDynamicTwainEvents_SinkHelper iDynamicTwainEvents_SinkHelper = (_IDynamicTwainEvents_SinkHelper)this.m_aEventSinkHelpers[num];
-                            if (iDynamicTwainEvents_SinkHelper.m_OnPreAllTransfersDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnPreAllTransfersDelegate.@Equals(handler))
+                            if (iDynamicTwainEvents_SinkHelper.m_OnPreAllTransfersDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnPreAllTransfersDelegate.Equals(handler))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(num);
                                 this.m_ConnectionPoint.Unadvise(iDynamicTwainEvents_SinkHelper.m_dwCookie);
@@ -431,7 +429,7 @@ namespace DYNAMICTWAINCTRLLib {
                         do
                         {
                             _IDynamicTwainEvents_SinkHelper iDynamicTwainEvents_SinkHelper = (_IDynamicTwainEvents_SinkHelper)this.m_aEventSinkHelpers[num];
-                            if (iDynamicTwainEvents_SinkHelper.m_OnPostAllTransfersDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnPostAllTransfersDelegate.@Equals(handler))
+                            if (iDynamicTwainEvents_SinkHelper.m_OnPostAllTransfersDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnPostAllTransfersDelegate.Equals(handler))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(num);
                                 this.m_ConnectionPoint.Unadvise(iDynamicTwainEvents_SinkHelper.m_dwCookie);
@@ -496,7 +494,7 @@ namespace DYNAMICTWAINCTRLLib {
                         do
                         {
                             _IDynamicTwainEvents_SinkHelper iDynamicTwainEvents_SinkHelper = (_IDynamicTwainEvents_SinkHelper)this.m_aEventSinkHelpers[num];
-                            if (iDynamicTwainEvents_SinkHelper.m_OnTransferErrorDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnTransferErrorDelegate.@Equals(handler))
+                            if (iDynamicTwainEvents_SinkHelper.m_OnTransferErrorDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnTransferErrorDelegate.Equals(handler))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(num);
                                 this.m_ConnectionPoint.Unadvise(iDynamicTwainEvents_SinkHelper.m_dwCookie);
@@ -561,7 +559,7 @@ namespace DYNAMICTWAINCTRLLib {
                         do
                         {
                             _IDynamicTwainEvents_SinkHelper iDynamicTwainEvents_SinkHelper = (_IDynamicTwainEvents_SinkHelper)this.m_aEventSinkHelpers[num];
-                            if (iDynamicTwainEvents_SinkHelper.m_OnTransferCancelledDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnTransferCancelledDelegate.@Equals(handler))
+                            if (iDynamicTwainEvents_SinkHelper.m_OnTransferCancelledDelegate != null && iDynamicTwainEvents_SinkHelper.m_OnTransferCancelledDelegate.Equals(handler))
                             {
                                 this.m_aEventSinkHelpers.RemoveAt(num);
                                 this.m_ConnectionPoint.Unadvise(iDynamicTwainEvents_SinkHelper.m_dwCookie);
@@ -594,7 +592,7 @@ namespace DYNAMICTWAINCTRLLib {
         /// </summary>
         public _IDynamicTwainEvents_EventProvider(object container)
         {
-            m_ConnectionPointContainer = (global::System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)@container;
+            m_ConnectionPointContainer = (global::System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)container;
         }
 
         event _IDynamicTwainEvents_OnPostTransferEventHandler _IDynamicTwainEvents_Event.OnPostTransfer
