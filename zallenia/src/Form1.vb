@@ -19,10 +19,10 @@ Public Class Form1
     End Sub
 
 #Region "Parameters"
-    Dim test1 As Boolean
+    Dim firstAttachment As Boolean
     Dim scanvar As Integer
-    Dim cx, hm1, updatef As Integer
-    Dim wh, ch, xt As Boolean
+    Dim lastPage, hm1, updatef As Integer
+    Dim fromDisk, ch, xt As Boolean
     Dim strFileName As String
 
 #End Region
@@ -140,7 +140,7 @@ Public Class Form1
     ''' recipient, then copy the page images.
     ''' </summary>
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        If Not fgh() Then
+        If Not ValidateFields() Then
             Exit Sub
         End If
 
@@ -198,8 +198,8 @@ Public Class Form1
         s = s & "," & x
         s = s & "," & m
         ' hm stores the highest page index, not the page count. Example: a main image plus two
-        ' attachments chosen from disk (wh True, f = 2) stores 2.
-        If wh = True Then
+        ' attachments chosen from disk (fromDisk True, f = 2) stores 2.
+        If fromDisk = True Then
             s = s & "," & f
         Else
             s = s & "," & CStr(scanvar - 1)
@@ -224,13 +224,13 @@ Public Class Form1
             s = s & ")"
             ExQuery("Insert")
         Next
-        ' cx uses the same rule as hm above, so the loop copies exactly hm + 1 files.
-        If wh = True Then
-            cx = f
+        ' lastPage uses the same rule as hm above, so the loop copies exactly hm + 1 files.
+        If fromDisk = True Then
+            lastPage = f
         Else
-            cx = scanvar - 1
+            lastPage = scanvar - 1
         End If
-        For i = 0 To cx
+        For i = 0 To lastPage
 
             If i = 0 Then
                 ' Page 0 is named file code & document number & ".jpg"; page i adds "(i)".
@@ -293,50 +293,50 @@ Public Class Form1
     ''' </summary>
     Private Sub TreeView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TreeView1.DoubleClick
 
-        Dim ab As Integer
+        Dim fileCode As Integer
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
-        Dim xxx As TreeNode = sender.selectednode
-        If sender.selectednode IsNot Nothing AndAlso xxx.Level = 2 Then
-            If Not (xxx.Parent.Text = " ") Then
-                ComboBox1.Text = xxx.Parent.Text
+        Dim node As TreeNode = sender.selectednode
+        If sender.selectednode IsNot Nothing AndAlso node.Level = 2 Then
+            If Not (node.Parent.Text = " ") Then
+                ComboBox1.Text = node.Parent.Text
             End If
 
-            Label9.Text = xxx.Text
+            Label9.Text = node.Text
         Else
             Exit Sub
         End If
-        If xxx.Text Is Nothing Then
+        If node.Text Is Nothing Then
             Exit Sub
         End If
 
         s = "select * from files where name='"
-        s = s + "" & Replace(xxx.Parent.Text, "'", "''") & "'"
+        s = s + "" & Replace(node.Parent.Text, "'", "''") & "'"
         ExQuery("Select")
 
         If ds.Tables(0).Rows.Count <> 0 Then
-            ab = ds.Tables(0).Rows(0)("code").ToString
+            fileCode = ds.Tables(0).Rows(0)("code").ToString
         End If
         s = "select * from main where file_number=" + ds.Tables(0).Rows(0)("code").ToString
 
-        s = s & " and  document_number=" & xxx.Text
+        s = s & " and  document_number=" & node.Text
 
         ExQuery("Select")
 
         ' hm is the highest page index. The loop below rebuilds extb(0) to extb(hm) from the
         ' file naming rule.
-        Dim abc As Integer = ds.Tables(0).Rows(0)("hm").ToString
+        Dim hm As Integer = ds.Tables(0).Rows(0)("hm").ToString
         TextBox1.Text = ds.Tables(0).Rows(0)("document_address").ToString
         DateTimePicker1.Value = ds.Tables(0).Rows(0)("document_date")
         TextBox2.Text = ds.Tables(0).Rows(0)("d_number").ToString
 
-        Dim kz As Object
+        Dim documentCase As Object
 
-        kz = ds.Tables(0).Rows(0)("document_case")
+        documentCase = ds.Tables(0).Rows(0)("document_case")
 
-        If kz = 2 Then
+        If documentCase = 2 Then
             RadioButton2.Checked = True
-        ElseIf kz = 1 Then
+        ElseIf documentCase = 1 Then
             RadioButton1.Checked = True
         End If
 
@@ -346,11 +346,11 @@ Public Class Form1
 
         ComboBox2.Text = ds1.Tables(0).Rows(0)("name").ToString
         s = "select * from files where name='"
-        s = s + "" & Replace(xxx.Parent.Text, "'", "''") & "'"
+        s = s + "" & Replace(node.Parent.Text, "'", "''") & "'"
         ExQuery("Select")
         s = "select * from pp where file_number=" + ds.Tables(0).Rows(0)("code").ToString
 
-        s = s & " and  document_number=" & Val(xxx.Text)
+        s = s & " and  document_number=" & Val(node.Text)
 
         ExQuery("Select")
         If ds.Tables(0).Rows.Count <> 0 Then
@@ -374,9 +374,9 @@ Public Class Form1
             strs1(0) = Application.StartupPath
 
             strs1(1) = "\images\"
-            strs1(2) = (CStr(ab))
+            strs1(2) = (CStr(fileCode))
 
-            strs1(3) = xxx.Text
+            strs1(3) = node.Text
 
             strs1(4) = (".jpg")
 
@@ -386,9 +386,9 @@ Public Class Form1
                 strs(0) = Application.StartupPath
 
                 strs(1) = "\images\"
-                strs(2) = (CStr(ab))
+                strs(2) = (CStr(fileCode))
 
-                strs(3) = xxx.Text
+                strs(3) = node.Text
 
                 strs(4) = (".jpg")
 
@@ -401,19 +401,19 @@ Public Class Form1
                 Exit Sub
             End If
             ListBox2.Items.Clear()
-            MsgBox((abc))
+            MsgBox((hm))
 
             ' ListBox2 item 0 is the original; items 1..hm hold their own index, which
             ' ListBox2_DoubleClick reads back with Val.
-            For i = 0 To abc
+            For i = 0 To hm
                 If i = 0 Then
                     Dim strs(4) As String
                     strs(0) = Application.StartupPath
 
                     strs(1) = "\images\"
-                    strs(2) = (CStr(ab))
+                    strs(2) = (CStr(fileCode))
 
-                    strs(3) = xxx.Text
+                    strs(3) = node.Text
 
                     strs(4) = (".jpg")
 
@@ -425,9 +425,9 @@ Public Class Form1
                     strs(0) = Application.StartupPath
 
                     strs(1) = "\images\"
-                    strs(2) = (CStr(ab))
+                    strs(2) = (CStr(fileCode))
 
-                    strs(3) = xxx.Text
+                    strs(3) = node.Text
                     strs(4) = "("
                     strs(5) = CStr(i)
                     strs(6) = (").jpg")
@@ -440,13 +440,13 @@ Public Class Form1
 
 
             ' updatef records how many pages were already on disk, so Button6 copies only
-            ' pages added after this load; wh False takes that branch.
-            updatef = (abc)
-            wh = False
-            f = (abc)
-            ' With scanvar = hm + 1 and f = hm, both save branches (scanvar - 1 or f) write
+            ' pages added after this load; fromDisk False takes that branch.
+            updatef = (hm)
+            fromDisk = False
+            f = (hm)
+            ' With scanvar = CInt(hm + 1) and f = hm, both save branches (scanvar - 1 or f) write
             ' back the same hm.
-            scanvar = CInt(abc + 1)
+            scanvar = CInt(hm + 1)
     End Sub
 
     ''' <summary>
@@ -471,7 +471,7 @@ Public Class Form1
             Exit Sub
         Else
 
-            Dim ab As Integer = ds.Tables(0).Rows(0)("hm").ToString
+            Dim hm As Integer = ds.Tables(0).Rows(0)("hm").ToString
 
             s = "select * from files where name='"
             s = s + "" & Replace(ComboBox1.Text, "'", "''") & "'"
@@ -498,10 +498,10 @@ Public Class Form1
             s = s & " and  document_number=" & Val(Label9.Text)
 
             ExQuery("Delete")
-            Dim je As String
-            ' ab is the stored hm, so pages 0..hm are recycled under the same names used when
-            ' saving.
-            For i = 0 To ab
+            Dim pagePath As String
+            ' hm is the stored highest page index, so pages 0..hm are recycled under the names
+            ' used when saving.
+            For i = 0 To hm
 
                 If i = 0 Then
                     Dim strs(4) As String
@@ -512,8 +512,8 @@ Public Class Form1
                     strs(3) = Label9.Text
 
                     strs(4) = (".jpg")
-                    je = Join(strs, "")
-                    Recycle(je)
+                    pagePath = Join(strs, "")
+                    Recycle(pagePath)
                 Else
                     Dim strs(6) As String
                     strs(0) = Application.StartupPath
@@ -525,8 +525,8 @@ Public Class Form1
                     strs(5) = CStr(i)
                     strs(6) = (").jpg")
 
-                    je = Join(strs, "")
-                    Recycle(je)
+                    pagePath = Join(strs, "")
+                    Recycle(pagePath)
                 End If
             Next
 
@@ -567,7 +567,7 @@ Public Class Form1
         s += ("#, few=" & m)
         s += (", d_number='" + Replace(TextBox2.Text, "'", "''") + "'")
         s = s & " , document_case=" & x
-        If wh = False Then
+        If fromDisk = False Then
             s = s & " ,hm=" & CStr(scanvar - 1)
         Else
             s = s & " ,hm=" & f
@@ -607,15 +607,15 @@ Public Class Form1
 
 
         Next
-        If wh = True Then
-            cx = f
+        If fromDisk = True Then
+            lastPage = f
         Else
-            cx = scanvar - 1
+            lastPage = scanvar - 1
         End If
         ' For a document loaded from the tree, pages 0..updatef are already in the images
         ' folder. Only indexes after updatef are copied. Example: updatef = 2 and five
         ' ListBox2 items copy pages 3 and 4.
-        If wh = False Then
+        If fromDisk = False Then
             MsgBox(updatef)
             MsgBox(ListBox2.Items.Count - 1)
             For i = updatef + 1 To ListBox2.Items.Count - 1
@@ -624,9 +624,9 @@ Public Class Form1
 
             Next
         Else
-            ' When the main image was chosen from disk (wh True), all pages 0..f are copied,
+            ' When the main image was chosen from disk (fromDisk True), all pages 0..f are copied,
             ' overwriting same-named files.
-            For i = 0 To cx
+            For i = 0 To lastPage
 
                 If i = 0 Then
                     FileCopy(extb(i), Application.StartupPath & "\images\" & c & Label9.Text & ".jpg")
@@ -668,13 +668,13 @@ Public Class Form1
                 DateTimePicker1.Value = ds.Tables(0).Rows(0)("document_date")
                 TextBox2.Text = ds.Tables(0).Rows(0)("d_number").ToString
 
-                Dim kz As String
+                Dim documentCase As String
 
-                kz = ds.Tables(0).Rows(0)("document_case").ToString
+                documentCase = ds.Tables(0).Rows(0)("document_case").ToString
 
-                If kz = CStr(2) Then
+                If documentCase = CStr(2) Then
                     RadioButton2.Checked = True
-                ElseIf kz = CStr(1) Then
+                ElseIf documentCase = CStr(1) Then
                     RadioButton1.Checked = True
                 End If
 
@@ -717,7 +717,7 @@ Public Class Form1
             ExQuery("Select")
             ' The files and main lookups are repeated here because ds was overwritten by the
             ' pp query above.
-            Dim bb As Integer = ds.Tables(0).Rows(0)("code")
+            Dim fileCode As Integer = ds.Tables(0).Rows(0)("code")
             s = "select * from main where file_number=" + ds.Tables(0).Rows(0)("code").ToString
 
             s = s & " and  document_number=" & Val(TextBox3.Text)
@@ -729,7 +729,7 @@ Public Class Form1
             strs(0) = Application.StartupPath
 
             strs(1) = "\images\"
-            strs(2) = (CStr(bb))
+            strs(2) = (CStr(fileCode))
 
             strs(3) = CStr(Val(TextBox3.Text))
 
@@ -751,7 +751,7 @@ Public Class Form1
                     strs2(0) = Application.StartupPath
 
                     strs2(1) = "\images\"
-                    strs2(2) = (CStr(bb))
+                    strs2(2) = (CStr(fileCode))
 
                     strs2(3) = CStr(Val(TextBox3.Text))
                     strs2(4) = "("
@@ -765,7 +765,7 @@ Public Class Form1
             Next
             ' The page counters are set as a document opened from the tree sets them.
             updatef = hm1
-            wh = False
+            fromDisk = False
             f = hm1
             scanvar = hm1 + 1
         End If
@@ -782,7 +782,7 @@ Public Class Form1
         End If
         ' Read before ShowDialog, so it still holds the main image path chosen through the
         ' same dialog in Button13.
-        Dim str3 As String = ofd.FileName
+        Dim mainImagePath As String = ofd.FileName
         ofd.Filter = "Image Files (*.bmp) | *.bmp|JPEG Files (*.jpg)|*.jpg|Gif Files (*.gif)|*.gif|AllFiles (*.*)|*.*"
 
         ofd.FilterIndex = 2
@@ -822,17 +822,17 @@ Public Class Form1
 
             ' On the first attachment, the "original" entry is added ahead of it so ListBox2
             ' index 0 is always the main image.
-            If test1 = True Then
+            If firstAttachment = True Then
                 ListBox2.Items.Add("النسخة الاصلية")
 
-                extb(0) = str3
+                extb(0) = mainImagePath
 
                 PictureBox1.Image = Image.FromFile(ofd.FileName)
 
                 f += 1
                 ListBox2.Items.Add(f)
                 extb(f) = ofd.FileName
-                test1 = False
+                firstAttachment = False
 
 
             Else
@@ -857,7 +857,7 @@ Public Class Form1
     ''' press adds a page, counted by scanvar as save, update, remove and view read them.
     ''' </summary>
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        wh = False
+        fromDisk = False
         strFileName = Path.GetTempFileName()
         Twain.TransferMode = DYNAMICTWAINCTRLLib.enumTW_TRANSFERMODE.TWSX_FILE
         If Twain.SetFileXferInfo(strFileName, DYNAMICTWAINCTRLLib.enumTW_FILEFORMAT.TWFF_JFIF) AndAlso Twain.AcquireImage() Then
@@ -873,18 +873,18 @@ Public Class Form1
 
     Private Sub Twain_OnPostTransfer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Twain.OnPostTransfer
 
-        Dim stream11 As New System.IO.FileStream(strFileName, IO.FileMode.Open)
-        PictureBox1.Image = System.Drawing.Image.FromStream(stream11)
-        stream11.Close()
+        Dim stream As New System.IO.FileStream(strFileName, IO.FileMode.Open)
+        PictureBox1.Image = System.Drawing.Image.FromStream(stream)
+        stream.Close()
 
     End Sub
 
     ''' <summary>
-    ''' Picks the main image from disk. wh True makes save and update count pages with f rather
-    ''' than scanvar.
+    ''' Picks the main image from disk. fromDisk True makes save and update count pages with f
+    ''' rather than scanvar.
     ''' </summary>
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
-        wh = True
+        fromDisk = True
 
         ofd.Filter = "Image Files (*.bmp) | *.bmp|JPEG Files (*.jpg)|*.jpg|Gif Files (*.gif)|*.gif|AllFiles (*.*)|*.*"
 
@@ -907,7 +907,7 @@ Public Class Form1
         If (ofd.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             PictureBox1.Image = Image.FromFile(ofd.FileName)
             k = True
-            test1 = True
+            firstAttachment = True
             f = 0
             extb(0) = ofd.FileName
 
@@ -960,12 +960,12 @@ Public Class Form1
         Next
 
     End Sub
-#Region "Function fgh"
+#Region "Function ValidateFields"
     ''' <summary>
     ''' Validates the entry fields in order, marking the first failing control and returning
     ''' False. Later checks are not reached.
     ''' </summary>
-    Function fgh() As Boolean
+    Function ValidateFields() As Boolean
         If Len(Trim(ComboBox1.Text)) = 0 Then
             ErrorProvider1.SetError(ComboBox1, "الرجاءاختيارالوارد من")
             ComboBox1.Focus()

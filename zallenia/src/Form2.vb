@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Adds a name to the files table. Form3 (out) and Form5 (pcode) are the same dialog on their
-''' own tables. An empty name is refused as fgh refuses an empty field.
+''' own tables. An empty name is refused as ValidateFields refuses an empty field.
 ''' </summary>
 Public Class Form2
     Protected table As String = "files"
