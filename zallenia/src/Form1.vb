@@ -444,9 +444,9 @@ Public Class Form1
             updatef = (hm)
             fromDisk = False
             f = (hm)
-            ' With scanvar = CInt(hm + 1) and f = hm, both save branches (scanvar - 1 or f) write
+            ' With scanvar = hm + 1 and f = hm, both save branches (scanvar - 1 or f) write
             ' back the same hm.
-            scanvar = CInt(hm + 1)
+            scanvar = hm + 1
     End Sub
 
     ''' <summary>
@@ -481,8 +481,7 @@ Public Class Form1
             s = s & " and  document_number=" & Val(Label9.Text)
             r = (MsgBox("هل انت متاكدمن الحذف", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "انتبه"))
 
-            ' 6 is MsgBoxResult.Yes.
-            If r = 6 Then
+            If r = MsgBoxResult.Yes Then
                 ' A Bitmap built from a file keeps that file open until disposed. The shown
                 ' image is released before its file is recycled below.
                 If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
@@ -577,7 +576,7 @@ Public Class Form1
         s = s & " and  document_number=" & Val(Label9.Text)
         r = (MsgBox("هل انت متاكدمن التعديل", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "انتبه"))
 
-        If r = 6 Then
+        If r = MsgBoxResult.Yes Then
             ExQuery("Update")
         Else
             Exit Sub
@@ -1007,7 +1006,7 @@ Public Class Form1
 
         End If
         ' A document date later than now is rejected.
-        If CDate(DateTimePicker1.Value) > Now Then
+        If DateTimePicker1.Value > Now Then
             MsgBox("ادخالك للتاريخ غير صحيح")
             Return (False)
         End If
