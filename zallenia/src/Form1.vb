@@ -382,17 +382,7 @@ Public Class Form1
 
             If FileExists(Join(strs1, "")) Then
 
-                Dim strs(4) As String
-                strs(0) = Application.StartupPath
-
-                strs(1) = "\images\"
-                strs(2) = (CStr(fileCode))
-
-                strs(3) = node.Text
-
-                strs(4) = (".jpg")
-
-                Dim myBmp As New Bitmap(Join(strs, ""))
+                Dim myBmp As New Bitmap(Join(strs1, ""))
 
 
                 PictureBox1.Image = myBmp

@@ -103,9 +103,7 @@ Module m1Public
         End Try
     End Sub
     Function FileExists(ByVal FileFullPath As String) As Boolean
-        Dim tmpFile As System.IO.FileInfo
-        tmpFile = New System.IO.FileInfo(FileFullPath)
-        Return tmpFile.Exists
+        Return New System.IO.FileInfo(FileFullPath).Exists
     End Function
     ''' <summary>
     ''' Removes a deleted document's page image. Sending it to the recycle bin fails on Mono, so
